@@ -12,6 +12,7 @@ Public Class JobTests
 
     ' Runs action while a timer answers each modal dialog it opens: a message box is noted and
     ' closed (after onMessage has run); a file dialog gets fileName, or is cancelled without one.
+    ' Mono's message box keeps its text in the field msgbox_text.
     Private Function Run(action As Action, Optional fileName As String = Nothing, Optional onMessage As Action = Nothing) As List(Of String)
         Dim messages As New List(Of String)
         Dim answered As Form = Nothing
@@ -122,6 +123,7 @@ Public Class JobTests
         Click(f, 23, 2)
         Assert.Equal(2, Num(2, 3))
         Assert.Equal("2", Cells(f)(23).Text)
+        ' Shift is held on the X display, as a player would, so ShiftKeyDown reads it.
         Process.Start("xdotool", "keydown shift").WaitForExit()
         Try
             For n = 1 To 20
