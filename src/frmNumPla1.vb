@@ -623,7 +623,8 @@ Public Class frmNumPla1
         Dim sTemp As String
         Dim myArray() As String
         Dim myArray2() As String
-        Dim I, J, ps As Integer
+        Dim I, J, ps, nPtn As Integer
+        Dim nNum(,) As Integer
 
         'ダイアログへ
         With OFD
@@ -653,13 +654,14 @@ Public Class frmNumPla1
         'タブによりデータ分離
         myArray = Split(sTemp, vbTab)
 
-        ' Bad numbers or missing fields throw inside this block and are reported by the single
-        ' message in Catch.
+        ' Bad numbers, a pattern number outside 0 to 4 or missing fields throw inside this block,
+        ' before CPtn and Pattern.Num change, and are reported by the single message in Catch.
         Try
             'パターンナンバー取得
-            CPtn = Int32.Parse(myArray(0))
+            nPtn = Int32.Parse(myArray(0))
+            If nPtn < 0 Or nPtn > 4 Then Throw New FormatException()
             'データ整形
-            ReDim Pattern.Num(6, 6)
+            ReDim nNum(6, 6)
             ' Element 0 is the pattern number, so rows start at element 1. The empty element after
             ' the last tab is never read.
             For I = 0 To 6
@@ -667,9 +669,11 @@ Public Class frmNumPla1
                 myArray2 = Split(myArray(I + 1), ",")
                 For J = 0 To 6
                     'ナンプレ検査用データ
-                    Pattern.Num(J, I) = Int32.Parse(myArray2(J))
+                    nNum(J, I) = Int32.Parse(myArray2(J))
                 Next
             Next
+            CPtn = nPtn
+            Pattern.Num = nNum
 
             'ナンプレパターンの挿入
             InsertPattern()

@@ -8,7 +8,8 @@ Public Class JobTests
     Private Const Wrong = "答えが間違っています。"
     Private Const BadFile = "ファイルの内容が正しくありません。"
     ' Pattern 0's only solution, as a saved game.
-    Private Const Solved = "0" & vbTab & "1,5,3,4,6,2,7" & vbTab & "6,2,1,7,3,4,5" & vbTab & "4,6,7,5,1,3,2" & vbTab & "3,7,4,2,5,6,1" & vbTab & "2,3,5,6,7,1,4" & vbTab & "5,1,2,3,4,7,6" & vbTab & "7,4,6,1,2,5,3" & vbTab
+    Private Const Rows = "1,5,3,4,6,2,7" & vbTab & "6,2,1,7,3,4,5" & vbTab & "4,6,7,5,1,3,2" & vbTab & "3,7,4,2,5,6,1" & vbTab & "2,3,5,6,7,1,4" & vbTab & "5,1,2,3,4,7,6" & vbTab & "7,4,6,1,2,5,3" & vbTab
+    Private Const Solved = "0" & vbTab & Rows
 
     ' Runs action while a timer answers each modal dialog it opens: a message box is noted and
     ' closed (after onMessage has run); a file dialog gets fileName, or is cancelled without one.
@@ -177,12 +178,20 @@ Public Class JobTests
         f.Dispose()
     End Sub
 
+    ' A refused file leaves the game as it was, so a restart still works on it.
     <Theory>
     <InlineData("")>
     <InlineData("0" & vbTab & "1,2,3")>
-    Public Sub OpenRefusesAnEmptyOrMalformedFile(text As String)
+    <InlineData("5" & vbTab & Rows)>
+    Public Sub OpenRefusesAnEmptyOrMalformedFileAndKeepsTheGame(text As String)
         Dim f = Game()
+        Dim p = ShownPattern(f)
+        Click(f, 0, 2)
         Assert.Equal({BadFile}, Open(f, text))
+        Assert.Equal(2, Num(0, 0))
+        Assert.Equal("2", Cells(f)(0).Text)
+        f.げーむのやり直しRToolStripMenuItem.PerformClick()
+        Assert.Equal(p, ShownPattern(f))
         f.Dispose()
     End Sub
 
