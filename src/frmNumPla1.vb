@@ -191,9 +191,8 @@ Public Class frmNumPla1
     'テキストボックスの初期化
     Private Sub TxtClear()
 
-        Dim I As Integer = 48
-        For J = 0 To I
-            txt(J).Text = ""
+        For I = 0 To 48
+            txt(I).Text = ""
         Next
 
     End Sub
