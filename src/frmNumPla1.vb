@@ -448,7 +448,7 @@ Public Class frmNumPla1
         player.Play()
 
         '動く
-        TimerThread()
+        MovePictures()
 
         'ピクチャーの座標移動
         Pic1.Top = 50
@@ -507,7 +507,7 @@ Public Class frmNumPla1
     ''' This runs on the UI thread. 25 steps of 200 ms block the form for about 5 s, and DoEvents
     ''' repaints between steps.
     ''' </summary>
-    Private Sub TimerThread()
+    Private Sub MovePictures()
 
 
         For X As Integer = 1 To 25
